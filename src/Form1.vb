@@ -12,6 +12,7 @@ Public Class Form1
             For Each registro As String In lstArquivo
                 lstDados.Items.Add(registro)
             Next
+            nomeArquivo = ArquivoCSV
             btnConverterCSV.Enabled = True
         Else
             MessageBox.Show("O arquivo <<" & txtArquivo.Text & ">> não foi localizado !")
@@ -46,8 +47,6 @@ Public Class Form1
 
         Try
 
-            ' Uses the path from the last dialog pick, not the text box, so a hand-typed path is
-            ' listed but not converted.
             Dim cons As New Conversor(nomeArquivo)
             dgvDados.DataSource = cons.ConverteCSVParaDataTable(True)
             ' Saving becomes available only after a conversion succeeds.
