@@ -64,9 +64,7 @@ Public Class Form1
 
         Try
             Dim conv As New Conversor(nomeArquivo)
-            ' Converts the source file again rather than saving the grid contents. The name
-            ' carries only the minute, so saves at 14:07 and at 15:07 both write Lanvevio_7.txt.
-            conv.ConverteTabelaParaCSV(conv.ConverteCSVParaDataTable(True), "c:\dados\Lanvevio_" & Now.Minute & ".txt", ",") 'arquivo que foi lido e convertido para DataTable
+            conv.ConverteTabelaParaCSV(dgvDados.DataSource, "c:\dados\Lanvevio_" & Now.ToString("yyyyMMdd_HHmmss") & ".txt", ",") 'arquivo que foi lido e convertido para DataTable
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
