@@ -73,4 +73,8 @@ Public Class Form1
 
     End Sub
 
+    Private Sub btnSair_Click(sender As Object, e As EventArgs) Handles btnSair.Click
+        Me.Close()
+    End Sub
+
 End Class
