@@ -9,6 +9,7 @@ Public Class Form1
         Dim ArquivoCSV As String = txtArquivo.Text.Trim
         If File.Exists(txtArquivo.Text) Then
             Dim lstArquivo() As String = File.ReadAllLines(ArquivoCSV)
+            lstDados.Items.Clear()
             For Each registro As String In lstArquivo
                 lstDados.Items.Add(registro)
             Next
@@ -33,13 +34,14 @@ Public Class Form1
         objLeArquivo.FileName = "Nome Arquivo"
         objLeArquivo.Filter = "Arquivos Textos (*.*)|*.*"
         Dim rsp As DialogResult = objLeArquivo.ShowDialog()
-        nomeArquivo = objLeArquivo.FileName
+        If rsp = DialogResult.OK Then nomeArquivo = objLeArquivo.FileName
 
-        If nomeArquivo = Nothing Then
+        If rsp <> DialogResult.OK OrElse nomeArquivo = Nothing Then
             MessageBox.Show("Arquivo Inválido", "Arquivo", MessageBoxButtons.OK)
         Else
             txtArquivo.Text = objLeArquivo.FileName
         End If
+        objLeArquivo.Dispose()
 
     End Sub
 

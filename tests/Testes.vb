@@ -27,6 +27,21 @@ Public Class Testes
     End Sub
 
     <Fact>
+    Public Sub EscolherCanceladoMantemOArquivoLido()
+        Dim form As Form1 = FormLido("nome,idade", "Ana,30")
+        Dim lido As String = Controle(Of TextBox)(form, "txtArquivo").Text
+        ' Closes the dialog (as Cancel) and then the message box that it brings.
+        Dim fecha As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler fecha.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(aberto) aberto IsNot form).ToList().ForEach(Sub(aberto) aberto.Close())
+        Controle(Of Button)(form, "btnArquivo").PerformClick()
+        fecha.Dispose()
+        Assert.Equal(lido, Controle(Of TextBox)(form, "txtArquivo").Text)
+        Controle(Of Button)(form, "btnConverterCSV").PerformClick()
+        Assert.Equal("Ana", CType(Controle(Of DataGridView)(form, "dgvDados").DataSource, DataTable).Rows(0)(0))
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub ConverterCaminhoDigitadoMostraTabela()
         Dim form As Form1 = FormLido("nome,idade", "Ana,30", "Beto,25")
         Controle(Of Button)(form, "btnConverterCSV").PerformClick()
